@@ -1,0 +1,56 @@
+Partial Class Form_JobConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OK_Button As System.Windows.Forms.Button
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents GroupBox_Allgemeines As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_JobName As System.Windows.Forms.Label
+    Friend WithEvents TextBox_JobName As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Destination As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Destination As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Source As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Source As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox_JobTemplate As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBox_Templates As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_SaveAsTemplate As System.Windows.Forms.Button
+    Friend WithEvents Label_Status As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_JobStatus As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStrip_BrowseButtons As System.Windows.Forms.ToolStrip
+    Friend WithEvents Button_BrowseSourceDir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button_BrowseDestDir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ErrorProvider_FormJobConfig As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TabControl_Options As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_Basics As System.Windows.Forms.TabPage
+    Friend WithEvents Label_Version As System.Windows.Forms.Label
+    Friend WithEvents Label_Path As System.Windows.Forms.Label
+    Friend WithEvents Label_ROBOCOPYVer As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel_ROBOCOPYPath As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPage_CMD As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_CMD As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox_CMD As System.Windows.Forms.TextBox
+    Friend WithEvents Button_CMDRun As System.Windows.Forms.Button
+    Friend WithEvents Button_CMDCopy As System.Windows.Forms.Button
+    Friend WithEvents Button_CMDPaste As System.Windows.Forms.Button
+    Friend WithEvents RadioButton_Move As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_Copy As System.Windows.Forms.RadioButton
+    Friend WithEvents FolderBrowserDialog_FormJobConfig As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents CheckBox_Mirror As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_Basics As System.Windows.Forms.GroupBox
+    Friend WithEvents TabPage_Selection As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Logging As System.Windows.Forms.TabPage
+    Friend WithEvents DateTimePicker_CancelJob As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBox_EndlessCopy As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_Errors As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_MBit As System.Windows.Forms.Label
+    Friend WithEvents Label_WaitTime As System.Windows.Forms.Label
+    Friend WithEvents Label_Tries As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_ReduceBandwith As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_WaitForShares As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_RestartMode As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown_Tries As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Sek As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_WaitTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GroupBox_SelectSubDirs As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_Level As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_CopySubDirsLevel As System.Windows.Forms.RadioButton
+End Class

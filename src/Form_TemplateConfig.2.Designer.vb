@@ -1,0 +1,49 @@
+Partial Class Form_TemplateConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox_SetReadOnly As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip_FormTempConfig As System.Windows.Forms.ToolTip
+    Friend WithEvents CheckBox_SetArchiv As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox_File1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Close As System.Windows.Forms.Button
+    Friend WithEvents Label_Files As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_SetAttribs As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_SetSystem As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_SetHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_SetEncrypted As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_SetCompressed As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_CopyContent As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_CopyAttribs As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_Output As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_ExtraFiles As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_OmittedFiles As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Dirs As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_SizesInBytes As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Jobheader As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_JobSummary As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_OutputFileProps As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_FileNames As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_PathNames As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Sizes As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_FileClasses As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_TimestampSourceFiles As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Progress As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_ETA As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage_Logging As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_LOGFile As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_OutputToLOGFile As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel_LOGFile As System.Windows.Forms.LinkLabel
+    Friend WithEvents CheckBox_AppendLOGFile As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_OutputConsole As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Charset As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Charset As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox_CopyFileTimestamp As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_CopyAccounting As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_DOSFileNames As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_CopyACL As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_DestFiles As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_CopyDirTimeStamp As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Level As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_FileAttribs As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_ReadOnly As System.Windows.Forms.CheckBox
+End Class

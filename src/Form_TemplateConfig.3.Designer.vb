@@ -1,0 +1,51 @@
+Partial Class Form_TemplateConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox_Archiv As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_System As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Hidden As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Encrypted As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Compressed As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_MaxSize As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown_MaxSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ErrorProvider_FormTempConfig As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TabControl_Options As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_Basics As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_Basics As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton_Copy As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_Move As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox_Mirror As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_JunctionPoints As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_RAW4Encrypted As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_EndlessCopy As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_ReCopy As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_ReCopy As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ComboBox_ReCopy As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox_CancelJob As System.Windows.Forms.CheckBox
+    Friend WithEvents DateTimePicker_CancelJob As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GroupBox_Errors As System.Windows.Forms.GroupBox
+    Friend WithEvents NumericUpDown_BandWith As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Tries As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_Tries As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_WaitTime As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_WaitTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Sek As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_WaitForShares As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_RestartMode As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_ReduceBandwith As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_MBit As System.Windows.Forms.Label
+    Friend WithEvents Button_WhattoCopy As System.Windows.Forms.Button
+    Friend WithEvents Button_WhichContent As System.Windows.Forms.Button
+    Friend WithEvents Button_HowToLOG As System.Windows.Forms.Button
+    Friend WithEvents TabPage_Selection As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_SelectFilename As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_File As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_FileMask As System.Windows.Forms.Label
+    Friend WithEvents TextBox_FileMask As System.Windows.Forms.TextBox
+    Friend WithEvents Label_DoNotCopy As System.Windows.Forms.Label
+    Friend WithEvents TextBox_DoNotCopy As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox_SelectSubDirs As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_Dir As System.Windows.Forms.PictureBox
+    Friend WithEvents RadioButton_CopyAllSubDirs As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_CopySubDirsLevel As System.Windows.Forms.RadioButton
+End Class
