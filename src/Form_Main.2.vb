@@ -4,7 +4,6 @@ Option Infer On
 Imports System.IO
 Imports System.ComponentModel
 Imports RoboGUI.Module_ROBOCOPY
-Imports RoboGUI.Module_ROBOCOPY.CopyJobs
 
 Partial Public Class Form_Main
   Inherits System.Windows.Forms.Form
@@ -88,7 +87,7 @@ Partial Public Class Form_Main
       For Each fName As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments & Path.DirectorySeparatorChar & Application.ProductName)
         ' The extension test is case-sensitive, so a file ending in lowercase ".rcj" is not
         ' loaded.
-        If fName.EndsWith(".RCJ") Then OpenJob(fName)
+        If fName.EndsWith(".RCJ") Then CopyJobs.OpenJob(fName)
       Next
 
     End If
@@ -136,13 +135,13 @@ Partial Public Class Form_Main
       ' Alle aktiven ROBOCOPY.EXE Prozesse abbrechen.
       ' ---------------------------------------------------------------------
 
-      If My.Settings.CancelJobsAtEnd And RunningJobs > 0 Then
+      If My.Settings.CancelJobsAtEnd And CopyJobs.RunningJobs > 0 Then
 
         ' The 5 seconds here match the Sleep call below.
         StatusStrip_Message.Text = "Auf das Abbrechen aller laufenden Jobs wird 5 Sekunden gewartet..."
         Beep()
         ' Cancelling happens only when the option is on and at least one job is running.
-        Call CancelAllRunningJobs()
+        Call CopyJobs.CancelAllRunningJobs()
 
         ' ___________________________________________________________________
         ' 5 Sekunden warten, damit die beendeten Jobs noch abgespeichert werden können
@@ -169,16 +168,16 @@ Partial Public Class Form_Main
     ' TESTEN OB KÖPIERVORGÄNGE AKTIV SIND UND ENTSPRECHENDE MELDUNG AUFBAUEN
     ' ---------------------------------------------------------------------
 
-    If RunningJobs > 0 Then
+    If CopyJobs.RunningJobs > 0 Then
 
       ' Singular wording only for exactly one job, plural for every other count.
-      If RunningJobs = 1 Then _Text &= "Es ist noch " & RunningJobs.ToString & " Kopierjob aktiv." Else _Text &= "Es sind noch " & RunningJobs.ToString & " Kopierjobs aktiv."
+      If CopyJobs.RunningJobs = 1 Then _Text &= "Es ist noch " & CopyJobs.RunningJobs.ToString & " Kopierjob aktiv." Else _Text &= "Es sind noch " & CopyJobs.RunningJobs.ToString & " Kopierjobs aktiv."
       If My.Settings.CancelJobsAtEnd Then
         _Text &= " Wenn Sie " & Application.ProductName & " jetzt beenden, "
-        If RunningJobs = 1 Then _Text &= "wird dieser Job abgebrochen." Else _Text &= "werden diese Jobs abgebrochen."
+        If CopyJobs.RunningJobs = 1 Then _Text &= "wird dieser Job abgebrochen." Else _Text &= "werden diese Jobs abgebrochen."
       Else
         _Text &= " Wenn Sie " & Application.ProductName & " jetzt beenden, "
-        If RunningJobs = 1 Then _Text &= "wird dieser Job unabhängig von " & Application.ProductName & " weiterlaufen." Else _Text &= "werden diese Jobs unabhängig von " & Application.ProductName & " weiterlaufen."
+        If CopyJobs.RunningJobs = 1 Then _Text &= "wird dieser Job unabhängig von " & Application.ProductName & " weiterlaufen." Else _Text &= "werden diese Jobs unabhängig von " & Application.ProductName & " weiterlaufen."
       End If
 
     End If
@@ -187,7 +186,7 @@ Partial Public Class Form_Main
 
     If _Text <> String.Empty Then _Text &= NewLine(2)
 
-    If UnsavedJobsExists Then
+    If CopyJobs.UnsavedJobsExists Then
       ' With unsaved jobs a Cancel button is offered as well, because Yes and No both close the
       ' program.
       _Text &= "Sollen die ungespeicherten Jobs vor dem Beenden gespeichert werden ?" & NewLine(2) & _
@@ -210,7 +209,7 @@ Partial Public Class Form_Main
 
     ' This must take the same branch as the check that chose the buttons, so that Cancel is only
     ' handled where it was offered.
-    If UnsavedJobsExists Then
+    If CopyJobs.UnsavedJobsExists Then
 
       Select Case _Result
 
@@ -218,7 +217,7 @@ Partial Public Class Form_Main
 
           StatusStrip_Message.Text = "Geänderte Jobs werden gespeichert und  " & Application.ProductName & " wird beendet..."
           ' Jobs are saved before the form closes. No is answered without saving.
-          SaveUnsavedJobs()
+          CopyJobs.SaveUnsavedJobs()
 
         Case MsgBoxResult.No
 
@@ -335,7 +334,7 @@ Partial Public Class Form_Main
 
     Try
 
-      CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
+      CopyJobs.CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
       ' The job is looked up by the generated name, which must therefore be unique.
       Dim _Job As CopyJob = CopyJobs.GetJob(_JobName)
 
@@ -354,7 +353,7 @@ Partial Public Class Form_Main
           ' Den Job wieder löschen
           ' ---------------------------------------------------------------------
 
-          DeleteJob(_JobName)
+          CopyJobs.DeleteJob(_JobName)
           StatusStrip_Message.Text = "Das Erstellen eines neuen Kopierjobs wurde abgebrochen."
 
         Case DialogResult.OK
@@ -500,7 +499,7 @@ Partial Public Class Form_Main
 
     Try
 
-      CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
+      CopyJobs.CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
       StatusStrip_Message.Text = "Der Kopierjob """ & _JobName & """ wurde erstellt."
 
     Catch ex As Exception
@@ -542,7 +541,7 @@ Partial Public Class Form_Main
 
       Try
 
-        CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
+        CopyJobs.CreateJob(_JobName, ComboBox_SourceDir.Text, ComboBox_DestDir.Text, ComboBox_JobTemplate.Text)
         ' If the start fails after CreateJob succeeded, the job stays in the list; the error text
         ' therefore covers both cases.
         Call Module_ROBOCOPY.CopyJobs.StartJob(_JobName, False)
@@ -581,11 +580,11 @@ Partial Public Class Form_Main
 
       For Each item As ListViewItem In .OfType(Of ListViewItem)
 
-        Select Case GetJob(item.SubItems(1).Text).Get_State
+        Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
           ' These state strings must match what Get_State returns exactly; any other value falls
           ' through unchanged.
           Case "erstellt", "geplant", "fertig", "gestoppt", "fehlerhaft"
-            GetJob(item.SubItems(1).Text).Deactivate()
+            CopyJobs.GetJob(item.SubItems(1).Text).Deactivate()
             _j += 1
         End Select
 
@@ -612,9 +611,9 @@ Partial Public Class Form_Main
       For Each item As ListViewItem In .OfType(Of ListViewItem)
 
         ' Running jobs and jobs that are only created are not activated here.
-        Select Case GetJob(item.SubItems(1).Text).Get_State
+        Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
           Case "deaktiviert", "geplant", "fertig", "gestoppt", "fehlerhaft"
-            GetJob(item.SubItems(1).Text).Activate()
+            CopyJobs.GetJob(item.SubItems(1).Text).Activate()
             _j += 1
         End Select
 
@@ -648,9 +647,9 @@ Partial Public Class Form_Main
 
         For Each item As ListViewItem In .OfType(Of ListViewItem)
 
-          Select Case GetJob(item.SubItems(1).Text).Get_State
+          Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
             Case "erstellt", "deaktiviert", "geplant", "fertig", "gestoppt", "fehlerhaft"
-              DeleteJob(GetJob(item.SubItems(1).Text).Name)
+              CopyJobs.DeleteJob(CopyJobs.GetJob(item.SubItems(1).Text).Name)
               _j += 1
           End Select
 
@@ -687,14 +686,14 @@ Partial Public Class Form_Main
 
         For Each item As ListViewItem In .OfType(Of ListViewItem)
 
-          Dim _Job As CopyJob = GetJob(item.SubItems(1).Text)
+          Dim _Job As CopyJob = CopyJobs.GetJob(item.SubItems(1).Text)
 
           Select Case _Job.Get_State
             ' Only running jobs can be cancelled; all other selected jobs are ignored.
             Case "gestartet"
 
               ' # Job abbrechen
-              CancelJob(_Job.Name)
+              CopyJobs.CancelJob(_Job.Name)
               _j += 1
 
           End Select
@@ -730,9 +729,9 @@ Partial Public Class Form_Main
 
       For Each item As ListViewItem In .OfType(Of ListViewItem)
 
-        Select Case GetJob(item.SubItems(1).Text).Get_State
+        Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
           Case "erstellt", "geplant", "fertig", "gestoppt", "fehlerhaft"
-            With GetJob(item.SubItems(1).Text)
+            With CopyJobs.GetJob(item.SubItems(1).Text)
 
               If MsgBox("Der Job """ & .Name & """ soll gestartet werden: " & NewLine(2) & .SourceDirectory & " -> " & .DestinationDirectory & NewLine(2) & "Wollen Sie diesen Kopiervorgang jetzt starten ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ROBOCOPY-Job starten ?") = MsgBoxResult.Yes Then
                 Call Module_ROBOCOPY.CopyJobs.StartJob(.Name, False)

@@ -57,6 +57,8 @@ Partial Public Class Form_Main
 
         ' Jobvorlagen laden
         StatusStrip_Message.Text = "Laden der Jobvorlagen..."
+        ' At the first start the folder does not exist yet; Form_Main_Shown creates it.
+        If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & DirectorySeparatorChar & Application.ProductName) Then
         For Each TempFile As String In _
         My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
                                         & DirectorySeparatorChar & Application.ProductName)
@@ -64,6 +66,7 @@ Partial Public Class Form_Main
             ' as templates.
             If TempFile.EndsWith(".RCT") Then JobTemplates.OpenTemplate(TempFile)
         Next
+        End If
         ' A "Standard" template loaded from disk is kept; a new one is created only when none was
         ' loaded.
         If JobTemplates.GetTemplate("Standard") Is Nothing Then

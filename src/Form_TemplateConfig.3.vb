@@ -439,7 +439,7 @@ Partial Public Class Form_TemplateConfig
             ' back. Control edits made since then are not included.
             Template.RCO = TempRCO
             Dim LVItem As ListViewItem = ListView_Templates.Items.Add(Template.Name)
-            LVItem.SubItems.Add(Template(False))
+            LVItem.SubItems.Add(Template.Get_CommandString(False))
             ' A new template counts as unsaved until Save is used.
             LVItem.Font = New Font(LVItem.Font, FontStyle.Bold)
             LVItem.Tag = True
@@ -463,7 +463,7 @@ Partial Public Class Form_TemplateConfig
                     Get_Values()
                     JT.RCO = TempRCO
                     JT.Save("")
-                    LV.SubItems(1).Text = JT(False)
+                    LV.SubItems(1).Text = JT.Get_CommandString(False)
                 End If
                 ' The changed mark is cleared whether or not the user chose to save, so answering
                 ' No drops the prompt for these edits.
@@ -483,7 +483,7 @@ Partial Public Class Form_TemplateConfig
             Get_Values()
             JT.RCO = TempRCO
             JT.Save("")
-            LastSelectedItem.SubItems(1).Text = JT(False)
+            LastSelectedItem.SubItems(1).Text = JT.Get_CommandString(False)
             LastSelectedItem.Tag = False
             LastSelectedItem.Font = New Font(LastSelectedItem.Font, FontStyle.Regular)
             Button_Save.Enabled = False

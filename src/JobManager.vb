@@ -127,7 +127,7 @@ Friend Class JobManager
         End Get
     End Property
 
-    Friend ReadOnly Property JobExists(ByVal Name As String) As Boolean
+    Friend Default ReadOnly Property JobExists(ByVal Name As String) As Boolean
         Get
             If CountJobs = 0 Then Return False
             Dim J As CopyJob = Nothing

@@ -31,6 +31,13 @@ Friend Class JobTemplate
         Form_Main.ComboBox_JobTemplate.Items.Add(Name)
     End Sub
 
+    ''' <summary>
+    ''' A nameless template that is listed nowhere, for reading the options of a job file.
+    ''' </summary>
+    Friend Sub New()
+        RCO.Set_StandardValues()
+    End Sub
+
 #End Region
 
 #Region "Functions"
@@ -104,25 +111,7 @@ Friend Class JobTemplate
             ' the .RCJ file exists.
             S = Shell(FN, AppWinStyle.Hide, True, 30000)
             If My.Computer.FileSystem.FileExists(Filename & ".RCJ") Then
-                Dim Info As String = String.Empty
-                ' Every appended line starts with "::", so the tool still accepts the file as a
-                ' job file. OpenTemplate reads these lines back.
-                Info = "::" & NewLine(1) & _
-                       ":: Zus. " & Application.ProductName & "-Informationen (erzeugt durch Version " & Application.ProductVersion & ")" & NewLine(1) & _
-                       ":: (Die nachstehenden Informationen sind auskommentiert," & NewLine(1) & _
-                       ":: damit die Jobdatei ROBOCOPY uebergeben werden kann." & NewLine(1) & _
-                       ":: Sie werden aber durch " & Application.ProductName & " ausgewertet !)" & NewLine(1) & _
-                       "::" & NewLine(1)
-                My.Computer.FileSystem.WriteAllText(Filename & ".RCJ", Info, True)
-
-                ' The cancel settings are only written for endless jobs, that is ones with MON or
-                ' MOT, that have cancelling enabled.
-                If (Me.RCO.Endless = True) And (Me.RCO.CancelJob = True) Then
-                    Info = "::" & vbTab & "CancelJob" & vbTab & vbTab & vbTab & ":: definiert einen Abbruch des Kopierjobs bei CancelDate" & NewLine(1) & _
-                           "::" & vbTab & "CancelDate:" & Me.RCO.CancelDate.ToString & vbTab & ":: definiert den Zeitpunkt fuer den Jobabbruch" & NewLine(1)
-                    My.Computer.FileSystem.WriteAllText(Filename & ".RCJ", Info, True)
-
-                End If
+                AppendInfo(Filename & ".RCJ", Me.RCO)
 
                 ' The finished job file is copied to .RCT. The .RCJ file is deleted only if that
                 ' copy exists, so on failure the job file is kept.
@@ -141,6 +130,32 @@ Friend Class JobTemplate
     End Sub
 
     ''' <summary>
+    ''' Appends the program's own "::" lines to a file that ROBOCOPY /SAVE wrote. Templates and
+    ''' jobs share them.
+    ''' </summary>
+    Friend Shared Sub AppendInfo(ByVal FileName As String, ByVal RCO As ROBOCOPY_Options)
+        Dim Info As String = String.Empty
+        ' Every appended line starts with "::", so the tool still accepts the file as a
+        ' job file. OpenTemplate reads these lines back.
+        Info = "::" & NewLine(1) & _
+               ":: Zus. " & Application.ProductName & "-Informationen (erzeugt durch Version " & Application.ProductVersion & ")" & NewLine(1) & _
+               ":: (Die nachstehenden Informationen sind auskommentiert," & NewLine(1) & _
+               ":: damit die Jobdatei ROBOCOPY uebergeben werden kann." & NewLine(1) & _
+               ":: Sie werden aber durch " & Application.ProductName & " ausgewertet !)" & NewLine(1) & _
+               "::" & NewLine(1)
+        My.Computer.FileSystem.WriteAllText(FileName, Info, True)
+
+        ' The cancel settings are only written for endless jobs, that is ones with MON or
+        ' MOT, that have cancelling enabled.
+        If (RCO.Endless = True) And (RCO.CancelJob = True) Then
+            Info = "::" & vbTab & "CancelJob" & vbTab & vbTab & vbTab & ":: definiert einen Abbruch des Kopierjobs bei CancelDate" & NewLine(1) & _
+                   "::" & vbTab & "CancelDate:" & RCO.CancelDate.ToString & vbTab & ":: definiert den Zeitpunkt fuer den Jobabbruch" & NewLine(1)
+            My.Computer.FileSystem.WriteAllText(FileName, Info, True)
+
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Reads an .RCT file line by line. Errors are only reported, reading stops there, and any
     ''' options already read stay set. An empty file name shows a message instead.
     ''' </summary>
@@ -149,6 +164,11 @@ Friend Class JobTemplate
             Dim SR As StreamReader
             Try
                 SR = New StreamReader(FileName)
+                ' Subdirectories and ETA are on by default but written only when set, so a file
+                ' that lacks them must switch them off.
+                Me.RCO.RO_S = False
+                Me.RCO.RO_E = False
+                Me.RCO.RO_ETA = False
                 Dim Line As String = String.Empty
                 While SR.EndOfStream = False
                     Line = SR.ReadLine()
@@ -219,6 +239,13 @@ Friend Class JobTemplate
                         If Line.StartsWith("LEV:") Then
                             Me.RCO.RO_LEV = True
                             Me.RCO.SubDirsLevel = Line.Substring(4)
+                        End If
+                        ' A job file also names its folders.
+                        If Line.StartsWith("SD:") Then
+                            Me.RCO.SourceDirectory = Line.Substring(3)
+                        End If
+                        If Line.StartsWith("DD:") Then
+                            Me.RCO.DestinationDirectory = Line.Substring(3)
                         End If
                         If Line.Trim = "ZB" Then
                             Me.RCO.RO_ZB = True

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Umfasst alle Optionen für den ROBOCOPY-Befehl
 ''' </summary>
+<Serializable()>
 Friend Structure ROBOCOPY_Options
     ''' <summary>
     ''' Being a Structure, every assignment copies all fields, so these methods change only the copy
