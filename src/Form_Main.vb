@@ -59,13 +59,13 @@ Partial Public Class Form_Main
         StatusStrip_Message.Text = "Laden der Jobvorlagen..."
         ' At the first start the folder does not exist yet; Form_Main_Shown creates it.
         If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & DirectorySeparatorChar & Application.ProductName) Then
-        For Each TempFile As String In _
-        My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
-                                        & DirectorySeparatorChar & Application.ProductName)
-            ' EndsWith here is case-sensitive, so files ending in lower-case ".rct" are not loaded
-            ' as templates.
-            If TempFile.EndsWith(".RCT") Then JobTemplates.OpenTemplate(TempFile)
-        Next
+            For Each TempFile As String In _
+            My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments _
+                                            & DirectorySeparatorChar & Application.ProductName)
+                ' EndsWith here is case-sensitive, so files ending in lower-case ".rct" are not loaded
+                ' as templates.
+                If TempFile.EndsWith(".RCT") Then JobTemplates.OpenTemplate(TempFile)
+            Next
         End If
         ' A "Standard" template loaded from disk is kept; a new one is created only when none was
         ' loaded.
