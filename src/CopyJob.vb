@@ -119,9 +119,9 @@ Friend Class CopyJob
     ''' <summary>
     ''' The whole call: ROBOCOPY.EXE, the folders, quoted when they hold a space, and the options.
     ''' </summary>
-    Private ReadOnly Property CommandString(ByVal Simulate As Boolean) As String
+    Private ReadOnly Property CommandString As String
         Get
-            Return My.Settings.ROBOCOPYPath & " " & Arguments(Simulate)
+            Return My.Settings.ROBOCOPYPath & " " & Arguments(False)
         End Get
     End Property
 
@@ -271,7 +271,7 @@ Friend Class CopyJob
     Friend Sub Schedule()
         Dim F As New Form_SchTask
         F.TextBox_SchedJobName.Text = N
-        F.TextBox_CommandString.Text = CommandString(False)
+        F.TextBox_CommandString.Text = CommandString
         If F.ShowDialog() = DialogResult.OK Then Set_State("geplant")
         F.Dispose()
     End Sub
@@ -288,7 +288,7 @@ Friend Class CopyJob
         End If
         If FileName.ToUpper.EndsWith(".RCJ") Then FileName = FileName.Substring(0, FileName.Length - 4)
 
-        Shell(CommandString(False) & " /QUIT /SAVE:""" & FileName.Trim(""""c) & """", AppWinStyle.Hide, True, 30000)
+        Shell(CommandString & " /QUIT /SAVE:""" & FileName.Trim(""""c) & """", AppWinStyle.Hide, True, 30000)
         If Not My.Computer.FileSystem.FileExists(FileName & ".RCJ") Then
             Throw New Exception("Der Job """ & N & """ konnte nicht nach " & FileName & ".RCJ gespeichert werden.")
         End If
