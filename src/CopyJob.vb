@@ -117,7 +117,8 @@ Friend Class CopyJob
     End Property
 
     ''' <summary>
-    ''' The whole call: ROBOCOPY.EXE, the folders, quoted when they hold a space, and the options.
+    ''' The whole call: ROBOCOPY.EXE, the folders, quoted when they hold a space or a backslash, and
+    ''' the options.
     ''' </summary>
     Private ReadOnly Property CommandString As String
         Get
@@ -132,7 +133,7 @@ Friend Class CopyJob
     End Property
 
     Private Shared Function Quote(ByVal Folder As String) As String
-        If Folder.Contains(" ") And Not Folder.Contains("""") Then Return """" & Folder & """"
+        If (Folder.Contains(" ") Or Folder.Contains("\")) And Not Folder.Contains("""") Then Return """" & Folder & """"
         Return Folder
     End Function
 
@@ -182,7 +183,8 @@ Friend Class CopyJob
         If ROBOCOPYVersion IsNot Nothing Then
             F.Label_ROBOCOPYVer.Text = ROBOCOPYVersion.FileMajorPart & "." & ROBOCOPYVersion.FileMinorPart & "." & ROBOCOPYVersion.FileBuildPart & "." & ROBOCOPYVersion.FilePrivatePart
         End If
-        F.Set_Values(RCO)
+        ' The dialog's Load resets its options to the standard values, so the job's follow it.
+        AddHandler F.Load, Sub() F.Set_Values(RCO)
 
         Show_ConfigWindow = F.ShowDialog()
         If Show_ConfigWindow = DialogResult.OK Then
@@ -272,8 +274,10 @@ Friend Class CopyJob
         Dim F As New Form_SchTask
         F.TextBox_SchedJobName.Text = N
         F.TextBox_CommandString.Text = CommandString
-        If F.ShowDialog() = DialogResult.OK Then Set_State("geplant")
+        Dim Result As DialogResult = F.ShowDialog()
         F.Dispose()
+        If Result <> DialogResult.OK Then Throw New Exception("Das Planen wurde abgebrochen.")
+        Set_State("geplant")
     End Sub
 
     ''' <summary>

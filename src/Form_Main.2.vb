@@ -248,6 +248,9 @@ Partial Public Class Form_Main
 
     End If
 
+    ' A tray icon still shown when the message loop ends is not removed cleanly.
+    If Not e.Cancel Then NotifyIcon_RoboGUI.Visible = False
+
     ' ___________________________________________________________________
     ' Änderungen an den Optionen speichern
     ' ---------------------------------------------------------------------

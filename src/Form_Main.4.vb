@@ -201,8 +201,10 @@ Partial Public Class Form_Main
         NotifyIcon_RoboGUI.Visible = (Me.WindowState = FormWindowState.Minimized)
     End Sub
     Private Sub IconMenu_OpenRoboGUI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IconMenu_OpenRoboGUI.Click
-        ' Restores the window state saved in Tag by the SizeChanged handler.
+        ' Restores the window state saved in Tag by the SizeChanged handler. Setting WindowState
+        ' from code need not raise SizeChanged, so the icon is hidden here.
         Me.WindowState = NotifyIcon_RoboGUI.Tag
+        NotifyIcon_RoboGUI.Visible = False
     End Sub
     Private Sub IconMenu_EndRoboGUI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IconMenu_EndRoboGUI.Click
         Application.Exit()
@@ -219,10 +221,12 @@ Partial Public Class Form_Main
 
     Private Sub NotifyIcon_RoboGUI_BalloonTipClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIcon_RoboGUI.BalloonTipClicked
         Me.WindowState = NotifyIcon_RoboGUI.Tag
+        NotifyIcon_RoboGUI.Visible = False
     End Sub
 
     Private Sub NotifyIcon_RoboGUI_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon_RoboGUI.MouseDoubleClick
         Me.WindowState = NotifyIcon_RoboGUI.Tag
+        NotifyIcon_RoboGUI.Visible = False
     End Sub
 #End Region
 

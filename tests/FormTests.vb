@@ -76,6 +76,8 @@ Public Class FormTests
                    F.Show()
                    F.CheckBox_CancelJobsAtEnd.Checked = True
                    F.OK_Button.PerformClick()
+                   ' Shown modal, setting DialogResult would close it; shown here without, it is closed by hand.
+                   F.Close()
                    Assert.True(RoboGUI.My.MySettings.Default.CancelJobsAtEnd)
                    F = New Form_Options
                    F.Show()

@@ -57,6 +57,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub JobWithBackslashFoldersCopiesItsFiles()
+        Dim Source As String = UI.NewFolder("a.txt", "A")
+        Dim Destination As String = UI.NewFolder()
+        Dim J As CopyJob = NewJob("Kopierjob 1", Source.Replace("/", "\"), Destination.Replace("/", "\"))
+        UI.Run(Sub() CopyJobs.StartJob("Kopierjob 1"))
+        UI.WaitFor(Function() J.Get_State <> "gestartet")
+        Assert.Equal("fertig", J.Get_State)
+        Assert.True(File.Exists(Path.Combine(Destination, "a.txt")))
+    End Sub
+
+    <Fact>
     Public Sub EndlessJobIsStoppedByCancelAndAtItsCancelDate()
         NewTemplate("Endlos", Function(R)
                                   R.Endless = True
