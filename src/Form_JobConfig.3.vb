@@ -324,7 +324,7 @@ Partial Public Class Form_JobConfig
     '''<summary>
     '''Log-Datei ein-/ausgeschaltet
     '''</summary>
-    Private Sub CheckBox_OutputToLOGFile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_OutputToLOGFile.CheckedChanged
+    Private Sub CheckBox_OutputToLOGFile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_OutputToLOGFile.CheckedChanged, CheckBox_OutputConsole.CheckedChanged
         LinkLabel_LOGFile.Enabled = CheckBox_OutputToLOGFile.Checked
         CheckBox_AppendLOGFile.Enabled = CheckBox_OutputToLOGFile.Checked
         ' The output group stays usable while at least one target, file or console, is selected.

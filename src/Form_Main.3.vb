@@ -209,10 +209,10 @@ If SelectedItems.Count > 1 Then ' deaktivieren, wenn mehr als ein job ausgewähl
      ContainsCancelableJobs = False
 ElseIf SelectedItems.Count = 1 Then ' nur ein Job ausgewählt
      ContainsRunnableJobs = False
-     Button_OpenLOGFile.Enabled = ContainsCancelableJobs
-     MenuBearbeiten_OpenLOGFile.Enabled = ContainsCancelableJobs
-     ContextMenu_OpenLOGFile.Enabled = ContainsCancelableJobs
 End If
+Button_OpenLOGFile.Enabled = ContainsCancelableJobs
+MenuBearbeiten_OpenLOGFile.Enabled = ContainsCancelableJobs
+ContextMenu_OpenLOGFile.Enabled = ContainsCancelableJobs
 
 Button_ActivateJob.Enabled = ContainsActiveJobs
 MenuBearbeiten_ActivateJob.Enabled = ContainsActiveJobs
@@ -432,6 +432,7 @@ End Sub
 Private Sub MenuExtras_ManageTemplates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuExtras_ManageTemplates.Click
 Dim ConfigDialog As New Form_TemplateConfig
 ConfigDialog.ShowDialog()
+ConfigDialog.Dispose()
 
 
 End Sub

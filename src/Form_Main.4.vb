@@ -28,8 +28,8 @@ Partial Public Class Form_Main
     End Sub
 
     ''' <summary>
-    ''' Shared by both combo boxes, so "sender" is whichever box changed. An empty text leaves the
-    ''' buttons as they are.
+    ''' Shared by both combo boxes, so "sender" is whichever box changed. An empty text disables the
+    ''' buttons, like a folder that does not exist.
     ''' </summary>
     Private Sub ComboBox_Dirs_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_SourceDir.TextChanged, ComboBox_DestDir.TextChanged
         Try
@@ -46,6 +46,9 @@ Partial Public Class Form_Main
                     QC_Button_CreateStart.Enabled = False
                     QC_Button_Create.Enabled = False
                 End If
+            Else
+                QC_Button_CreateStart.Enabled = False
+                QC_Button_Create.Enabled = False
             End If
         Catch ex As Exception
             QC_Button_CreateStart.Enabled = False

@@ -21,9 +21,9 @@ Public Class Form_Options
             If TV < 20 Then
                 Select Case MsgBox("Die Sichtbarkeit der Fenster beim Verschieben ist nur auf " & TV.ToString & "% eingestellt. Dies könnte zu Schwierigkeiten beim Benutzen des Programmes führen." & NewLine(1) & "Sind Sie sicher, dass Sie diesen Wert übernehmen wollen ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Fenstersichtbarkeit sehr niedrig")
                     Case MsgBoxResult.No
-                        ' Int drops the fraction, so a saved MovOpa of 0.755 shows as 75. MovOpa
+                        ' CInt rounds to whole percent, so a saved MovOpa of 0.29 shows as 29. MovOpa
                         ' must stay within 0 to 1, or the track bar rejects the value.
-                        Me.TrackBar_MovOpa.Value = Int(My.Settings.MovOpa * 100)
+                        Me.TrackBar_MovOpa.Value = CInt(My.Settings.MovOpa * 100)
                         Me.Label_MovOpaVal.Text = Me.TrackBar_MovOpa.Value.ToString & "%"
                         e.Cancel = True
                         Me.TrackBar_MovOpa.Focus()
@@ -66,7 +66,7 @@ Public Class Form_Options
     Private Sub Form_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.ProductName & " - Optionen"
         ' The track bar's 0 to 100 range maps to an opacity of 0.0 to 1.0.
-        Me.TrackBar_MovOpa.Value = Int(My.Settings.MovOpa * 100) ' Prozent - Aufrunden
+        Me.TrackBar_MovOpa.Value = CInt(My.Settings.MovOpa * 100) ' Prozent - Aufrunden
         Me.Label_MovOpaVal.Text = Me.TrackBar_MovOpa.Value.ToString & "%"
 
         If My.Settings.ROBOCOPYPath = String.Empty Then

@@ -39,6 +39,7 @@ Public Class Form_SchTask
 
       If Me.DialogResult = Windows.Forms.DialogResult.OK Then
 
+         ErrorProvider_FormSchTask.Clear()
          If TextBox_SchedJobName.Text.Trim = String.Empty Then
             ErrorProvider_FormSchTask.SetIconAlignment(TextBox_SchedJobName, ErrorIconAlignment.MiddleLeft)
             ErrorProvider_FormSchTask.SetError(TextBox_SchedJobName, "Geben Sie einen Jobnamen ein !")

@@ -7,10 +7,10 @@ Partial Public Class Form_TemplateConfig
     ''' Speichert das gewählte Template
     '''     
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
-        ' Close raises FormClosing, whose checks can cancel it and keep the dialog open; the save
-        ' call here has already run by then.
-        SaveChangedTemplate(LastSelectedItem)
+        ' Close raises FormClosing, whose checks can cancel it and keep the dialog open. Only a
+        ' dialog that closes (hidden, or given a result) offers to save, with the checked values.
         Close()
+        If Not Visible Or DialogResult <> Windows.Forms.DialogResult.None Then SaveChangedTemplate(LastSelectedItem)
     End Sub
 
     '''

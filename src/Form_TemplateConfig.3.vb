@@ -123,10 +123,14 @@ Partial Public Class Form_TemplateConfig
         If TempRCO.RO_MINAGE <> String.Empty Then
             CheckBox_OlderThan.Checked = True
             DateTimePicker_OlderThan.Value = DateTime.Parse(TempRCO.RO_MINAGE.Substring(6) & "." & TempRCO.RO_MINAGE.Substring(4, 2) & "." & TempRCO.RO_MINAGE.Substring(0, 4))
+        Else
+            CheckBox_OlderThan.Checked = False
         End If
         If TempRCO.RO_MAXAGE <> String.Empty Then
             CheckBox_YoungerThan.Checked = True
             DateTimePicker_YoungerThan.Value = DateTime.Parse(TempRCO.RO_MAXAGE.Substring(6) & "." & TempRCO.RO_MAXAGE.Substring(4, 2) & "." & TempRCO.RO_MAXAGE.Substring(0, 4))
+        Else
+            CheckBox_YoungerThan.Checked = False
         End If
         ' Each letter of RO_COPY toggles one copy-content checkbox independently, so letter order
         ' does not matter when loading.
@@ -521,9 +525,12 @@ Partial Public Class Form_TemplateConfig
         If LastSelectedItem IsNot Nothing Then
             If LastSelectedItem.Text <> "Standard" Then
                 If MsgBox("Wollen Sie wirklich die Jobvorlage""" & LastSelectedItem.Text & """löschen ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-                    ' The template is deleted from JobTemplates before its list entry is removed.
+                    ' The template is deleted from JobTemplates before its list entry is removed. Its
+                    ' changes are dropped with it, and the first entry takes its place, as at load.
                     JobTemplates.DeleteTemplate(LastSelectedItem.Text)
+                    LastSelectedItem.Tag = False
                     LastSelectedItem.Remove()
+                    If ListView_Templates.Items.Count > 0 Then ListView_Templates.Items(0).Selected = True
                 End If
             Else
                 MsgBox("Die Standardvorlage kann nicht gelöscht werden !", MsgBoxStyle.Exclamation, "Jobvorlage löschen")

@@ -168,7 +168,7 @@ Partial Public Class Form_TemplateConfig
         TemplateChanged()
     End Sub
 
-    Private Sub CheckBox_OutputToLOGFile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_OutputToLOGFile.CheckedChanged
+    Private Sub CheckBox_OutputToLOGFile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_OutputToLOGFile.CheckedChanged, CheckBox_OutputConsole.CheckedChanged
         LinkLabel_LOGFile.Enabled = CheckBox_OutputToLOGFile.Checked
         CheckBox_AppendLOGFile.Enabled = CheckBox_OutputToLOGFile.Checked
         GroupBox_Output.Enabled = CheckBox_OutputToLOGFile.Checked Or CheckBox_OutputConsole.Checked

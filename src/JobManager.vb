@@ -103,8 +103,10 @@ Friend Class JobManager
     End Sub
 
     Friend Sub PasteJobsFromClipboard()
-        ' Sub-items 2 and 3 give the source and destination folders.
-        Dim LVIL As List(Of ListViewItem) = CType(Clipboard.GetData(System.Windows.Forms.DataFormats.Serializable), List(Of ListViewItem))
+        ' Sub-items 2 and 3 give the source and destination folders. A clipboard without a job list,
+        ' such as text, pastes nothing.
+        Dim LVIL As List(Of ListViewItem) = TryCast(Clipboard.GetData(System.Windows.Forms.DataFormats.Serializable), List(Of ListViewItem))
+        If LVIL Is Nothing Then Exit Sub
         Dim LVI As ListViewItem = Nothing
         For Each LVI In LVIL
             ' Each pasted job gets a new free name, so a paste never hits the duplicate check in

@@ -46,7 +46,7 @@ Friend Class JobTemplate
     ''' AName is built before N is cleared. After that, Name no longer gives the file name.
     ''' </summary>
     Friend Sub Delete()
-        Form_Main.ComboBox_JobTemplate.Items.RemoveAt(Form_Main.ComboBox_JobTemplate.FindString(Name))
+        Form_Main.ComboBox_JobTemplate.Items.RemoveAt(Form_Main.ComboBox_JobTemplate.FindStringExact(Name))
         Dim AName As String = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.SpecialDirectories.MyDocuments & IO.Path.DirectorySeparatorChar & Application.ProductName, Name)
         N = Nothing
         RCO = Nothing
@@ -161,7 +161,7 @@ Friend Class JobTemplate
     ''' </summary>
     Friend Sub OpenTemplate(ByVal FileName As String)
         If FileName <> String.Empty Then
-            Dim SR As StreamReader
+            Dim SR As StreamReader = Nothing
             Try
                 SR = New StreamReader(FileName)
                 ' Subdirectories and ETA are on by default but written only when set, so a file
@@ -255,6 +255,9 @@ Friend Class JobTemplate
                         End If
                         If Line.StartsWith("COPY:") Then
                             Me.RCO.RO_COPY = Line.Trim.Substring(5)
+                        End If
+                        If Line.Trim = "NOCOPY" Then
+                            Me.RCO.RO_COPY = String.Empty
                         End If
                         If Line.Trim = "DCOPY:T" Then
                             Me.RCO.RO_DCOPY_T = True
@@ -433,6 +436,8 @@ Friend Class JobTemplate
                 End While
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Information, "Fehler beim Lesen der Jobvorlagen-Datei !")
+            Finally
+                If SR IsNot Nothing Then SR.Close()
             End Try
         Else
             MsgBox("Es wurde kein Dateiname angegeben. Aus diesem Grund kann keine Jobvorlage geladen werden.", MsgBoxStyle.Exclamation, "Fehler beim Öffnen der Jobvorlagen-Datei")

@@ -529,6 +529,11 @@ Friend Structure ROBOCOPY_Options
                         Me.RO_COPY = OptionFromArray.Trim.Substring(5)
                     End If
 
+                    ' /NOCOPY is the empty RO_COPY, which the output side writes as /NOCOPY again.
+                    If OptionFromArray.Trim = "NOCOPY" Then
+                        Me.RO_COPY = String.Empty
+                    End If
+
                     If OptionFromArray.Trim = "DCOPY:T" Then
                         Me.RO_DCOPY_T = True
                     End If
@@ -667,24 +672,24 @@ Friend Structure ROBOCOPY_Options
                     End If
 
                     If OptionFromArray.StartsWith("LOG:") Then
-                        Me.RO_LOG = OptionFromArray.Trim.Substring(4)
+                        Me.RO_LOG = OptionFromArray.Trim.Substring(4).Trim(""""c)
                     End If
 
                     ' "LOG:" and "LOG+:" are distinct prefixes, so each of the four log forms
                     ' matches only its own branch.
                     If OptionFromArray.StartsWith("LOG+:") Then
-                        Me.RO_LOG = OptionFromArray.Trim.Substring(5)
+                        Me.RO_LOG = OptionFromArray.Trim.Substring(5).Trim(""""c)
                         Me.LOG_Append = True
                     End If
 
                     ' Sets UNICODE so the output side writes UNILOG again instead of LOG.
                     If OptionFromArray.StartsWith("UNILOG:") Then
-                        Me.RO_LOG = OptionFromArray.Trim.Substring(7)
+                        Me.RO_LOG = OptionFromArray.Trim.Substring(7).Trim(""""c)
                         Me.UNICODE = True
                     End If
 
                     If OptionFromArray.StartsWith("UNILOG+:") Then
-                        Me.RO_LOG = OptionFromArray.Trim.Substring(8)
+                        Me.RO_LOG = OptionFromArray.Trim.Substring(8).Trim(""""c)
                         Me.LOG_Append = True
                         Me.UNICODE = True
                     End If

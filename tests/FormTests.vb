@@ -57,6 +57,11 @@ Public Class FormTests
                    Assert.Equal("TB", F.ComboBox_MaxSize.Text)
                    Dim Read As ROBOCOPY_Options = F.Get_Values()
                    Assert.Contains(" /MIN:5242880 /MAX:3298534883328", Read.Get_ROBOCOPYOptionsString())
+                   ' The output options need a log file or the console.
+                   F.CheckBox_OutputConsole.Checked = False
+                   Assert.False(F.GroupBox_Output.Enabled)
+                   F.CheckBox_OutputConsole.Checked = True
+                   Assert.True(F.GroupBox_Output.Enabled)
 
                    F.Tag = "Kopierjob 2"
                    F.TextBox_JobName.Text = "Kopierjob 1"

@@ -132,6 +132,10 @@ Public Class JobTests
         Dim Source As String = UI.NewFolder()
         NewJob("Original", Source, "/tmp/ziel", "Protokoll")
         UI.Run(Sub()
+                   ' Text on the clipboard is no job list: nothing is pasted.
+                   Clipboard.SetText("Kein Job")
+                   CopyJobs.PasteJobsFromClipboard()
+                   Assert.Equal(1, CopyJobs.CountJobs)
                    CopyJobs.CopyJobsToClipboard(New List(Of String) From {"Original"})
                    CopyJobs.PasteJobsFromClipboard()
                    Dim Pasted As CopyJob = CopyJobs.GetJob("Kopierjob 1")

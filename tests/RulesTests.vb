@@ -32,6 +32,9 @@ Public Class RulesTests
         Assert.Equal(3, O.RO_R)
         Assert.Equal("A.TMP B.TMP", O.RO_XF)
         Assert.Equal(" *.txt /MIR /XF A.TMP B.TMP /R:3 /W:5 /ETA", O.Get_ROBOCOPYOptionsString(False))
+        Assert.True(O.Set_ValuesFromString("ROBOCOPY C:\Quelle D:\Ziel /NOCOPY /LOG:""C:\Mein Ordner\job.log"""))
+        Assert.Equal(String.Empty, O.RO_COPY)
+        Assert.Equal("C:\MEIN ORDNER\JOB.LOG", O.RO_LOG)
     End Sub
 
 End Class

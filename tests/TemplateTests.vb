@@ -23,14 +23,18 @@ Public Class TemplateTests
                    T.RCO.RO_R = 3
                    T.RCO.RO_LOG = "/tmp/vorlage.log"
                    T.RCO.LOG_Append = True
+                   T.RCO.RO_COPY = String.Empty
                    T.Save("")
                    Expected = T.Get_CommandString(False)
                    JobTemplates = New TemplateManager
                    JobTemplates.OpenTemplate(Path.Combine(UI.ProgramFolder, "Nur oben.RCT"))
                    Assert.Equal(Expected, JobTemplates.GetTemplate("Nur oben").Get_CommandString(False))
+                   ' Read, the file is free again for saving.
+                   File.Open(Path.Combine(UI.ProgramFolder, "Nur oben.RCT"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
                End Sub)
         Assert.DoesNotContain("/E", Expected)
         Assert.Contains("/MIN:2048", Expected)
+        Assert.Contains("/NOCOPY", Expected)
     End Sub
 
     <Fact>
@@ -59,10 +63,17 @@ Public Class TemplateTests
     <Fact>
     Public Sub TemplateManagerListsTemplatesAndMarksAChange()
         UI.Run(Sub()
-                   JobTemplates.CreateTemplate("Bilder")
+                   JobTemplates.CreateTemplate("Bilder").RCO.RO_MINAGE = "20260101"
+                   JobTemplates.GetTemplate("Bilder").RCO.RO_MAXAGE = "20261212"
                    Dim F As New Form_TemplateConfig
                    F.Show()
                    Dim Standard As ListViewItem = F.ListView_Templates.FindItemWithText("Standard")
+                   ' The age filters of one template do not stay on for the next.
+                   Dim Bilder As ListViewItem = F.ListView_Templates.FindItemWithText("Bilder")
+                   Bilder.Selected = True
+                   Assert.True(F.CheckBox_OlderThan.Checked And F.CheckBox_YoungerThan.Checked)
+                   Standard.Selected = True
+                   Assert.False(F.CheckBox_OlderThan.Checked Or F.CheckBox_YoungerThan.Checked)
                    Assert.Equal(2, F.ListView_Templates.Items.Count)
                    Assert.Equal(JobTemplates.GetTemplate("Standard").Get_CommandString(False), Standard.SubItems(1).Text)
                    Standard.Selected = True
