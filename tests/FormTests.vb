@@ -50,6 +50,8 @@ Public Class FormTests
                    Options.Set_StandardValues()
                    Options.RO_MIN = 5242880
                    Options.RO_MAX = 3 * 1024L ^ 4
+                   ' A day above 12 is read back only under the German culture that the program is made for.
+                   Options.RO_MINAGE = "20261215"
                    Dim F As New Form_JobConfig
                    F.Set_Values(Options)
                    Assert.Equal(5D, F.NumericUpDown_MinSize.Value)
@@ -57,6 +59,7 @@ Public Class FormTests
                    Assert.Equal("TB", F.ComboBox_MaxSize.Text)
                    Dim Read As ROBOCOPY_Options = F.Get_Values()
                    Assert.Contains(" /MIN:5242880 /MAX:3298534883328", Read.Get_ROBOCOPYOptionsString())
+                   Assert.Equal("20261215", Read.RO_MINAGE)
                    ' The output options need a log file or the console.
                    F.CheckBox_OutputConsole.Checked = False
                    Assert.False(F.GroupBox_Output.Enabled)

@@ -47,6 +47,8 @@ Friend Module UI
                 CopyJobs = New JobManager
                 JobTemplates = New TemplateManager
                 RoboGUI.My.MyProject.Forms.Form_Main.ListView_JobQueue.Items.Clear()
+                ' As in the shown main window, the list's handle hands the jobs' state changes to this thread.
+                Dim ListHandle As IntPtr = RoboGUI.My.MyProject.Forms.Form_Main.ListView_JobQueue.Handle
                 RoboGUI.My.MyProject.Forms.Form_Main.ComboBox_JobTemplate.Items.Clear()
                 RoboGUI.My.MySettings.Default.ROBOCOPYPath = StubPath("ROBOCOPY.EXE")
                 ROBOCOPYVersion = FileVersionInfo.GetVersionInfo(RoboGUI.My.MySettings.Default.ROBOCOPYPath)
