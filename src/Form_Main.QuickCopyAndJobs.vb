@@ -578,7 +578,7 @@ Partial Public Class Form_Main
   ''' </summary>
   Private Sub DeactivateJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextMenu_DeactivateJob.Click, MenuBearbeiten_DeactivateJob.Click, Button_DeactivateJob.Click
 
-    Dim _j As Integer = 0
+    Dim JobCount As Integer = 0
     With ListView_JobQueue.SelectedItems
 
       For Each item As ListViewItem In .OfType(Of ListViewItem)
@@ -588,7 +588,7 @@ Partial Public Class Form_Main
           ' through unchanged.
           Case "erstellt", "geplant", "fertig", "gestoppt", "fehlerhaft"
             CopyJobs.GetJob(item.SubItems(1).Text).Deactivate()
-            _j += 1
+            JobCount += 1
         End Select
 
       Next
@@ -598,17 +598,17 @@ Partial Public Class Form_Main
     Check_Controls()
 
     ' Zero and more than one both use the plural text, e.g. "0 Jobs wurden deaktiviert."
-    If _j = 1 Then
-      StatusStrip_Message.Text = _j.ToString & " Job wurde deaktiviert."
+    If JobCount = 1 Then
+      StatusStrip_Message.Text = JobCount.ToString & " Job wurde deaktiviert."
     Else
-      StatusStrip_Message.Text = _j.ToString & " Jobs wurden deaktiviert."
+      StatusStrip_Message.Text = JobCount.ToString & " Jobs wurden deaktiviert."
     End If
 
   End Sub
 
   Private Sub ActivateJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ActivateJob.Click, ContextMenu_ActivateJob.Click, MenuBearbeiten_ActivateJob.Click
 
-    Dim _j As Integer = 0
+    Dim JobCount As Integer = 0
     With ListView_JobQueue.SelectedItems
 
       For Each item As ListViewItem In .OfType(Of ListViewItem)
@@ -617,17 +617,17 @@ Partial Public Class Form_Main
         Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
           Case "deaktiviert", "geplant", "fertig", "gestoppt", "fehlerhaft"
             CopyJobs.GetJob(item.SubItems(1).Text).Activate()
-            _j += 1
+            JobCount += 1
         End Select
 
       Next
 
     End With
 
-    If _j = 1 Then
-      StatusStrip_Message.Text = _j.ToString & " Job wurde aktiviert."
+    If JobCount = 1 Then
+      StatusStrip_Message.Text = JobCount.ToString & " Job wurde aktiviert."
     Else
-      StatusStrip_Message.Text = _j.ToString & " Jobs wurden aktiviert."
+      StatusStrip_Message.Text = JobCount.ToString & " Jobs wurden aktiviert."
     End If
 
     Check_Controls()
@@ -639,7 +639,7 @@ Partial Public Class Form_Main
   ''' </summary>
   Private Sub DeleteJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextMenu_DeleteJob.Click, MenuBearbeiten_DeleteJob.Click, Button_DeleteJob.Click
 
-    Dim _j As Integer = 0
+    Dim JobCount As Integer = 0
     With ListView_JobQueue.SelectedItems
 
       ' ___________________________________________________________________
@@ -653,15 +653,15 @@ Partial Public Class Form_Main
           Select Case CopyJobs.GetJob(item.SubItems(1).Text).Get_State
             Case "erstellt", "deaktiviert", "geplant", "fertig", "gestoppt", "fehlerhaft"
               CopyJobs.DeleteJob(CopyJobs.GetJob(item.SubItems(1).Text).Name)
-              _j += 1
+              JobCount += 1
           End Select
 
         Next
 
-        If _j = 1 Then
-          StatusStrip_Message.Text = _j.ToString & " Job wurde gelöscht."
+        If JobCount = 1 Then
+          StatusStrip_Message.Text = JobCount.ToString & " Job wurde gelöscht."
         Else
-          StatusStrip_Message.Text = _j.ToString & " Jobs wurden gelöscht."
+          StatusStrip_Message.Text = JobCount.ToString & " Jobs wurden gelöscht."
         End If
 
         Check_Controls()
@@ -678,7 +678,7 @@ Partial Public Class Form_Main
     ' Abbrechen von ausgewählten, laufenden Jobs
     ' ---------------------------------------------------------------------
 
-    Dim _j As Integer = 0
+    Dim JobCount As Integer = 0
     With ListView_JobQueue.SelectedItems
 
       ' ___________________________________________________________________
@@ -697,16 +697,16 @@ Partial Public Class Form_Main
 
               ' # Job abbrechen
               CopyJobs.CancelJob(_Job.Name)
-              _j += 1
+              JobCount += 1
 
           End Select
 
         Next
 
-        If _j = 1 Then
-          StatusStrip_Message.Text = _j.ToString & " Job wurde abgebrochen."
+        If JobCount = 1 Then
+          StatusStrip_Message.Text = JobCount.ToString & " Job wurde abgebrochen."
         Else
-          StatusStrip_Message.Text = _j.ToString & " Jobs wurden abgebrochen."
+          StatusStrip_Message.Text = JobCount.ToString & " Jobs wurden abgebrochen."
         End If
 
         Check_Controls()
@@ -727,7 +727,7 @@ Partial Public Class Form_Main
     ' Starten von ausgewählten Jobs
     ' ---------------------------------------------------------------------
 
-    Dim _j As Integer = 0
+    Dim JobCount As Integer = 0
     With ListView_JobQueue.SelectedItems
 
       For Each item As ListViewItem In .OfType(Of ListViewItem)
@@ -738,7 +738,7 @@ Partial Public Class Form_Main
 
               If MsgBox("Der Job """ & .Name & """ soll gestartet werden: " & NewLine(2) & .SourceDirectory & " -> " & .DestinationDirectory & NewLine(2) & "Wollen Sie diesen Kopiervorgang jetzt starten ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ROBOCOPY-Job starten ?") = MsgBoxResult.Yes Then
                 Call Module_ROBOCOPY.CopyJobs.StartJob(.Name, False)
-                _j += 1
+                JobCount += 1
               End If
 
             End With
@@ -748,10 +748,10 @@ Partial Public Class Form_Main
 
     End With
 
-    If _j = 1 Then
-      StatusStrip_Message.Text = _j.ToString & " Job wurde gestartet."
+    If JobCount = 1 Then
+      StatusStrip_Message.Text = JobCount.ToString & " Job wurde gestartet."
     Else
-      StatusStrip_Message.Text = _j.ToString & " Jobs wurden gestartet."
+      StatusStrip_Message.Text = JobCount.ToString & " Jobs wurden gestartet."
     End If
 
     Check_Controls()

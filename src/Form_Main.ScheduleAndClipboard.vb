@@ -19,7 +19,6 @@ For Each I As ListViewItem In ListView_JobQueue.SelectedItems
 ' The second column holds the job name, which is the lookup key into CopyJobs. The item's own Text
 ' holds the state.
 Dim CurrentJob As CopyJob = Module_ROBOCOPY.CopyJobs.GetJob(I.SubItems(1).Text)
-Dim NewException As Exception
 
      ' Only these four states can be scheduled. Jobs in any other state are skipped without a
      ' message and are not counted.
@@ -28,8 +27,8 @@ Dim NewException As Exception
           Try
           Module_ROBOCOPY.CopyJobs.ScheduleJob(CurrentJob.Name)
           ScheduledJobs += 1
-          Catch NewException
-          MsgBox("Der Job """ & CurrentJob.Name & """ konnte nicht geplant werden." & NewLine(2) & NewException.Message, MsgBoxStyle.Exclamation, "Job planen")
+          Catch Ex As Exception
+          MsgBox("Der Job """ & CurrentJob.Name & """ konnte nicht geplant werden." & NewLine(2) & Ex.Message, MsgBoxStyle.Exclamation, "Job planen")
           End Try
      End Select
 Next
@@ -126,17 +125,17 @@ Button_OpenLOGFile.Enabled = False
 MenuBearbeiten_OpenLOGFile.Enabled = False
 ContextMenu_OpenLOGFile.Enabled = False
 Else
-Dim ContainsActiveJobs As Boolean = False ' Job aktivieren
-Dim ContainsNOTCreatedJobs As Boolean = False ' Job deaktivieren
-Dim ContainsScheduledJobs As Boolean = False ' Job löschen
-Dim ContainsEditedJobs As Boolean = False ' Job bearbeiten
+Dim ContainsActivatableJobs As Boolean = False ' Job aktivieren
+Dim ContainsDeactivatableJobs As Boolean = False ' Job deaktivieren
+Dim ContainsDeletableJobs As Boolean = False ' Job löschen
+Dim ContainsEditableJobs As Boolean = False ' Job bearbeiten
 Dim ContainsRunnableJobs As Boolean = False ' alle Jobs starten
 Dim ContainsSaveableJobs As Boolean = False ' Job speichern
 Dim ContainsSchedulableJobs As Boolean = False ' Job planen
 Dim ContainsSimulateableJobs As Boolean = False ' Kopieren simulieren
 Dim ContainsStartableJobs As Boolean = False ' Job starten
 Dim ContainsStartedJobs As Boolean = False ' Job abbrechen
-Dim ContainsCancelableJobs As Boolean = False ' LOG-Datei öffnen
+Dim ContainsJobsWithLOGFile As Boolean = False ' LOG-Datei öffnen
 
 For Each I As ListViewItem In SelectedItems
      ' State is read from the item text. Flags are only ever set to True or to the same path
@@ -146,9 +145,9 @@ For Each I As ListViewItem In SelectedItems
 
           Case "erstellt"
 
-          ContainsNOTCreatedJobs = True
-          ContainsScheduledJobs = True
-          ContainsEditedJobs = True
+          ContainsDeactivatableJobs = True
+          ContainsDeletableJobs = True
+          ContainsEditableJobs = True
           ' Actions that launch ROBOCOPY stay disabled while no path is configured. Clearing the
           ' path elsewhere turns them all off on the next refresh.
           ContainsRunnableJobs = My.Settings.ROBOCOPYPath <> String.Empty
@@ -159,42 +158,41 @@ For Each I As ListViewItem In SelectedItems
 
           Case "deaktiviert"
 
-          ContainsActiveJobs = True
-          ContainsScheduledJobs = True
-          ContainsEditedJobs = True
+          ContainsActivatableJobs = True
+          ContainsDeletableJobs = True
+          ContainsEditableJobs = True
           ContainsSaveableJobs = My.Settings.ROBOCOPYPath <> String.Empty
-          ContainsCancelableJobs = True
+          ContainsJobsWithLOGFile = True
 
           Case "geplant"
 
-          ContainsActiveJobs = True
-          ContainsNOTCreatedJobs = True
-          ContainsScheduledJobs = True
+          ContainsActivatableJobs = True
+          ContainsDeactivatableJobs = True
+          ContainsDeletableJobs = True
           ContainsSaveableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsRunnableJobs = My.Settings.ROBOCOPYPath <> String.Empty
-          ContainsSaveableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsSimulateableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsStartableJobs = My.Settings.ROBOCOPYPath <> String.Empty
-          ContainsCancelableJobs = True
+          ContainsJobsWithLOGFile = True
 
           Case "gestartet"
 
           ContainsStartedJobs = True
           ContainsSaveableJobs = My.Settings.ROBOCOPYPath <> String.Empty
-          ContainsCancelableJobs = True
+          ContainsJobsWithLOGFile = True
 
           Case "fertig", "gestoppt", "fehlerhaft"
 
-          ContainsActiveJobs = True
-          ContainsNOTCreatedJobs = True
-          ContainsScheduledJobs = True
-          ContainsEditedJobs = True
+          ContainsActivatableJobs = True
+          ContainsDeactivatableJobs = True
+          ContainsDeletableJobs = True
+          ContainsEditableJobs = True
           ContainsRunnableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsSaveableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsSchedulableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsSimulateableJobs = My.Settings.ROBOCOPYPath <> String.Empty
           ContainsStartableJobs = My.Settings.ROBOCOPYPath <> String.Empty
-          ContainsCancelableJobs = True
+          ContainsJobsWithLOGFile = True
 
      End Select
 Next
@@ -203,29 +201,29 @@ Next
 ' With several jobs selected, single-job actions are turned off. With exactly one selected, "start
 ' all" is turned off.
 If SelectedItems.Count > 1 Then ' deaktivieren, wenn mehr als ein job ausgewählt ist
-     ContainsEditedJobs = False
+     ContainsEditableJobs = False
      ContainsStartableJobs = False
      ContainsSchedulableJobs = False
-     ContainsCancelableJobs = False
+     ContainsJobsWithLOGFile = False
 ElseIf SelectedItems.Count = 1 Then ' nur ein Job ausgewählt
      ContainsRunnableJobs = False
 End If
-Button_OpenLOGFile.Enabled = ContainsCancelableJobs
-MenuBearbeiten_OpenLOGFile.Enabled = ContainsCancelableJobs
-ContextMenu_OpenLOGFile.Enabled = ContainsCancelableJobs
+Button_OpenLOGFile.Enabled = ContainsJobsWithLOGFile
+MenuBearbeiten_OpenLOGFile.Enabled = ContainsJobsWithLOGFile
+ContextMenu_OpenLOGFile.Enabled = ContainsJobsWithLOGFile
 
-Button_ActivateJob.Enabled = ContainsActiveJobs
-MenuBearbeiten_ActivateJob.Enabled = ContainsActiveJobs
-ContextMenu_ActivateJob.Enabled = ContainsActiveJobs
-Button_DeactivateJob.Enabled = ContainsNOTCreatedJobs
-MenuBearbeiten_DeactivateJob.Enabled = ContainsNOTCreatedJobs
-ContextMenu_DeactivateJob.Enabled = ContainsNOTCreatedJobs
-Button_DeleteJob.Enabled = ContainsScheduledJobs
-MenuBearbeiten_DeleteJob.Enabled = ContainsScheduledJobs
-ContextMenu_DeleteJob.Enabled = ContainsScheduledJobs
-Button_EditJob.Enabled = ContainsEditedJobs
-MenuBearbeiten_EditJob.Enabled = ContainsEditedJobs
-ContextMenu_EditJob.Enabled = ContainsEditedJobs
+Button_ActivateJob.Enabled = ContainsActivatableJobs
+MenuBearbeiten_ActivateJob.Enabled = ContainsActivatableJobs
+ContextMenu_ActivateJob.Enabled = ContainsActivatableJobs
+Button_DeactivateJob.Enabled = ContainsDeactivatableJobs
+MenuBearbeiten_DeactivateJob.Enabled = ContainsDeactivatableJobs
+ContextMenu_DeactivateJob.Enabled = ContainsDeactivatableJobs
+Button_DeleteJob.Enabled = ContainsDeletableJobs
+MenuBearbeiten_DeleteJob.Enabled = ContainsDeletableJobs
+ContextMenu_DeleteJob.Enabled = ContainsDeletableJobs
+Button_EditJob.Enabled = ContainsEditableJobs
+MenuBearbeiten_EditJob.Enabled = ContainsEditableJobs
+ContextMenu_EditJob.Enabled = ContainsEditableJobs
 Button_RunAllJobs.Enabled = ContainsRunnableJobs
 MenuCopy_StartAllJobs.Enabled = ContainsRunnableJobs
 Button_SaveJob.Enabled = ContainsSaveableJobs
@@ -373,7 +371,7 @@ End Select
 
 End Select
 Next
-check_controls()
+Check_Controls()
 End Sub
 
 

@@ -161,11 +161,10 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub ADUpdateAsync_UpdateProgressChanged(ByVal sender As Object, ByVal e As System.Deployment.Application.DeploymentProgressChangedEventArgs) Handles ADUpdateAsync.UpdateProgressChanged
-        Dim sProgress As String = _
+        StatusStrip_Message.Text = _
         Calc_ComputerUnit(e.BytesCompleted) & " von " & _
         Calc_ComputerUnit(e.BytesTotal) & " des Updates heruntergeladen (" & _
         e.ProgressPercentage.ToString() & "%)."
-        StatusStrip_Message.Text = sProgress
     End Sub
 
     Private Sub ADUpdateAsync_UpdateCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles ADUpdateAsync.UpdateCompleted
@@ -382,8 +381,7 @@ Partial Public Class Form_Main
         OpenFileDialog_FormMain.CheckFileExists = True
 
         If OpenFileDialog_FormMain.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim temp As String = OpenFileDialog_FormMain.FileName
-            Call CopyJobs.OpenJob(temp)
+            Call CopyJobs.OpenJob(OpenFileDialog_FormMain.FileName)
         End If
 
     End Sub

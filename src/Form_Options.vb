@@ -17,9 +17,9 @@ Public Class Form_Options
     Private Sub Form_Options_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then
 
-            Dim TV As Integer = Me.TrackBar_MovOpa.Value ' Sichtbarkeit in %
-            If TV < 20 Then
-                Select Case MsgBox("Die Sichtbarkeit der Fenster beim Verschieben ist nur auf " & TV.ToString & "% eingestellt. Dies könnte zu Schwierigkeiten beim Benutzen des Programmes führen." & NewLine(1) & "Sind Sie sicher, dass Sie diesen Wert übernehmen wollen ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Fenstersichtbarkeit sehr niedrig")
+            Dim OpacityPercent As Integer = Me.TrackBar_MovOpa.Value ' Sichtbarkeit in %
+            If OpacityPercent < 20 Then
+                Select Case MsgBox("Die Sichtbarkeit der Fenster beim Verschieben ist nur auf " & OpacityPercent.ToString & "% eingestellt. Dies könnte zu Schwierigkeiten beim Benutzen des Programmes führen." & NewLine(1) & "Sind Sie sicher, dass Sie diesen Wert übernehmen wollen ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Fenstersichtbarkeit sehr niedrig")
                     Case MsgBoxResult.No
                         ' CInt rounds to whole percent, so a saved MovOpa of 0.29 shows as 29. MovOpa
                         ' must stay within 0 to 1, or the track bar rejects the value.

@@ -129,11 +129,11 @@ Public Class Form_SchTask
 
    End Sub
 
-   Private Sub FormAdvFiles_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
+   Private Sub FormSchTask_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
       Me.Opacity = My.Settings.MovOpa
    End Sub
 
-   Private Sub FormAdvFiles_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
+   Private Sub FormSchTask_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
       Me.Opacity = 1
    End Sub
    Private Sub TextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_SchedJobName.GotFocus, TextBox_SchedPassword.GotFocus, TextBox_SchedUser.GotFocus
@@ -141,10 +141,8 @@ Public Class Form_SchTask
    End Sub
 
    Private Sub ComboBox_SchedFreq_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_SchedFreq.SelectedIndexChanged
-      Dim Base As String = ComboBox_SchedFreq.Text.ToUpper
-
       ' Values that match neither case leave the time box as it was.
-      Select Case Base
+      Select Case ComboBox_SchedFreq.Text.ToUpper
          Case "EINMAL", "TÄGLICH"
             TextBox_Time.Enabled = True
          Case "NACH SYSTEMSTART", "NACH DEM ANMELDEN"
