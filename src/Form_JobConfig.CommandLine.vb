@@ -59,7 +59,7 @@ Partial Public Class Form_JobConfig
             ' RO_IPG and the shown value are inverse over 64: an RO_IPG of 16 shows 4, and
             ' Get_Values turns 4 back into 16. Zero means no limit and is kept out of the
             ' division.
-            NumericUpDown_BandWith.Value = (64 / TempRCO.RO_IPG).ToString
+            NumericUpDown_BandWith.Value = CDec(64 / TempRCO.RO_IPG)
         Else
             CheckBox_ReduceBandwith.Checked = False
             NumericUpDown_BandWith.Value = 1
@@ -323,7 +323,7 @@ Partial Public Class Form_JobConfig
         If CheckBox_ReduceBandwith.Checked Then
             ' Inverse of the conversion in Set_Values. It round-trips exactly only when the shown
             ' value divides 64.
-            TempRCO.RO_IPG = 64 / Val(NumericUpDown_BandWith.Value)
+            TempRCO.RO_IPG = 64 / CDbl(NumericUpDown_BandWith.Value)
         Else
             TempRCO.RO_IPG = 0
         End If
@@ -579,8 +579,8 @@ Partial Public Class Form_JobConfig
         ' Selecting "[Benutzerdefiniert]", which TextBox_CMD_TextChanged does while the user
         ' types, loads nothing, so typed edits are not overwritten by a template.
         If ComboBox_Templates.Text <> "[Benutzerdefiniert]" Then
-            Dim JobTemplate As JobTemplate = JobTemplates.GetTemplate(ComboBox_Templates.Text)
-            Set_Values(JobTemplate.RCO)
+            Dim SelectedTemplate As JobTemplate = JobTemplates.GetTemplate(ComboBox_Templates.Text)
+            Set_Values(SelectedTemplate.RCO)
             Refresh_CMD()
         End If
         ' Saving is only offered for custom settings and when a ROBOCOPYPath is set.
@@ -589,7 +589,6 @@ Partial Public Class Form_JobConfig
 
     Private Sub Button_CMDSimulate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_CMDSimulate.Click
         Dim CMDString As String
-        Dim dummy As Integer = 0
         ' /K keeps the console open after robocopy ends, so the listing can be read.
         CMDString = "CMD.EXE /K " & TextBox_CMD.Text
         ' /L makes robocopy only list what it would do, so nothing is copied, moved or deleted. It
@@ -599,7 +598,7 @@ Partial Public Class Form_JobConfig
         Try
             ' With Wait set to False, Shell returns the process ID at once and does not wait for
             ' the console to close.
-            dummy = Shell(CMDString, AppWinStyle.NormalFocus, False)
+            Shell(CMDString, AppWinStyle.NormalFocus, False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Fehler beim Aufrufen des Konsolenfensters")
         End Try
@@ -607,25 +606,24 @@ Partial Public Class Form_JobConfig
 
     Private Sub Button_Analyze_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Analyze.Click
         Dim analyzedRCO As New ROBOCOPY_Options
-        Dim DialogResult As MsgBoxResult
+        Dim Answer As MsgBoxResult
         ' Parsing starts from Set_StandardValues, not from the form's current options. Set_Values
         ' then overwrites every control from the result.
         analyzedRCO.Set_StandardValues()
         ' If the string cannot be parsed, no message is shown and the form is left unchanged.
         If analyzedRCO.Set_ValuesFromString(TextBox_CMD.Text) Then
-            DialogResult = MsgBox("Befehl wurde erfolgreich analysiert: " & NewLine(2) & _
+            Answer = MsgBox("Befehl wurde erfolgreich analysiert: " & NewLine(2) & _
                                   "Befehl:" & vbTab & vbTab & analyzedRCO.Befehl & NewLine(1) & _
                                   "Quellverzeichnis: " & vbTab & analyzedRCO.SourceDirectory & NewLine(1) & _
                                   "Zielverzeichnis:" & vbTab & analyzedRCO.DestinationDirectory & NewLine(1) & _
                                   "Optionen:" & vbTab & vbTab & analyzedRCO.OptionString & NewLine(1) & _
                                   "Dateimaske:" & vbTab & analyzedRCO.FileMask & NewLine(2) & _
                                   "Sollen diese Optionen jetzt angewendet werden ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Optionen setzen ?")
-            If DialogResult = MsgBoxResult.Yes Then
+            If Answer = MsgBoxResult.Yes Then
                 ' Set_Values clears the flag at its end, so it stays raised from here through the
                 ' whole load.
                 SetValuesIsActive = True
                 TextBox_Source.Text = analyzedRCO.SourceDirectory
-                SetValuesIsActive = True
                 TextBox_Destination.Text = analyzedRCO.DestinationDirectory
                 Set_Values(analyzedRCO)
             End If

@@ -42,7 +42,7 @@ Partial Class Form_JobConfig
                 End If
                 ' Surrounding double quotes are stripped so that a quoted path still passes
                 ' DirectoryExists.
-                If My.Computer.FileSystem.DirectoryExists(Me.TextBox_Source.Text.Trim(Chr(34))) = False Then
+                If My.Computer.FileSystem.DirectoryExists(Me.TextBox_Source.Text.Trim(""""c)) = False Then
                     Beep()
                     Me.ErrorProvider_FormJobConfig.SetError(Me.TextBox_Source, "Dieses Verzeichnis existiert nicht !")
                     e.Cancel = True
@@ -52,7 +52,7 @@ Partial Class Form_JobConfig
                 Else
                     Me.ErrorProvider_FormJobConfig.SetError(Me.TextBox_Source, "")
                 End If
-                If My.Computer.FileSystem.DirectoryExists(Me.TextBox_Destination.Text.Trim(Chr(34))) = False Then
+                If My.Computer.FileSystem.DirectoryExists(Me.TextBox_Destination.Text.Trim(""""c)) = False Then
                     Beep()
                     Me.ErrorProvider_FormJobConfig.SetError(Me.TextBox_Destination, "Dieses Verzeichnis existiert nicht !")
                     e.Cancel = True
@@ -62,7 +62,7 @@ Partial Class Form_JobConfig
                 Else
                     Me.ErrorProvider_FormJobConfig.SetError(Me.TextBox_Destination, "")
                 End If
-                If CStr(Me.ComboBox_Templates.Text) = String.Empty Then
+                If Me.ComboBox_Templates.Text = String.Empty Then
                     Beep()
                     Me.ErrorProvider_FormJobConfig.SetError(Me.ComboBox_Templates, "Wählen Sie eine JobvorSlage aus der Liste aus !")
                     e.Cancel = True
@@ -72,9 +72,8 @@ Partial Class Form_JobConfig
                 Else
                     Me.ErrorProvider_FormJobConfig.SetError(Me.ComboBox_Templates, "")
                 End If
-                Dim aChar As Char = CChar(String.Empty)
                 ' Each character except the wildcards * and ? is passed to IsValidPath on its own.
-                For Each aChar In TextBox_FileMask.Text
+                For Each aChar As Char In TextBox_FileMask.Text
                     If aChar.ToString <> "*" And aChar.ToString <> "?" Then
                         If IsValidPath(CStr(aChar)) = False Then
                             Beep()
@@ -102,8 +101,7 @@ Partial Class Form_JobConfig
 
                 ' The same character check and normalization as the file mask, applied to the
                 ' exclusion fields.
-                aChar = CChar(String.Empty)
-                For Each aChar In TextBox_DoNotCopy.Text
+                For Each aChar As Char In TextBox_DoNotCopy.Text
                     If aChar.ToString <> "*" And aChar.ToString <> "?" Then
                         If IsValidPath(CStr(aChar)) = False Then
                             Beep()
@@ -124,8 +122,7 @@ Partial Class Form_JobConfig
                     TextBox_DoNotCopy.Text = TextBox_DoNotCopy.Text.Trim
                 End If
 
-                aChar = CChar(String.Empty)
-                For Each aChar In TextBox_SubDirsNotCopy.Text
+                For Each aChar As Char In TextBox_SubDirsNotCopy.Text
                     If aChar.ToString <> "*" And aChar.ToString <> "?" Then
                         If Not IsValidPath(CStr(aChar)) Then
                             Beep()
@@ -258,23 +255,23 @@ Partial Class Form_JobConfig
                     My.Settings.ROBOCOPYPath = Form_Options.OpenFileDialog_Options.FileName
                     Me.LinkLabel_ROBOCOPYPath.Text = Form_Options.OpenFileDialog_Options.FileName
                     ROBOCOPYVersion = FileVersionInfo.GetVersionInfo(Form_Options.OpenFileDialog_Options.FileName)
-                    Me.Label_ROBOCOPYVer.Text = ROBOCOPYVersion.FileMajorPart & "." & [ROBOCOPYVersion].FileMinorPart & "." & ROBOCOPYVersion.FileBuildPart & "." & ROBOCOPYVersion.FilePrivatePart
+                    Me.Label_ROBOCOPYVer.Text = ROBOCOPYVersion.FileMajorPart & "." & ROBOCOPYVersion.FileMinorPart & "." & ROBOCOPYVersion.FileBuildPart & "." & ROBOCOPYVersion.FilePrivatePart
                     ' The four version parts are joined and compared as exact strings. Any version
                     ' not listed, newer or older, falls to Case Else. The path is saved in every
                     ' case and the message is only a warning.
-                    Select Case ROBOCOPYVersion.FileMajorPart.ToString & "." & [ROBOCOPYVersion].FileMinorPart.ToString & "." & [ROBOCOPYVersion].FileBuildPart.ToString & "." & [ROBOCOPYVersion].FilePrivatePart.ToString
+                    Select Case ROBOCOPYVersion.FileMajorPart.ToString & "." & ROBOCOPYVersion.FileMinorPart.ToString & "." & ROBOCOPYVersion.FileBuildPart.ToString & "." & ROBOCOPYVersion.FilePrivatePart.ToString
                         ' No message for this version.
                         Case "5.1.10.1027"
                             'meine Version
                         Case "5.1.1.1010"
-                            MsgBox("Die gefundene ROBOCOPY-Version (" & [ROBOCOPYVersion].FileMajorPart.ToString & "." & [ROBOCOPYVersion].FileMinorPart.ToString & "." & [ROBOCOPYVersion].FileBuildPart.ToString & "." & [ROBOCOPYVersion].FilePrivatePart.ToString & ") wird von RoboGUI unterstützt, ist aber schon ein wenig älter." & Module_ROBOCOPY.NewLine(1) & _
+                            MsgBox("Die gefundene ROBOCOPY-Version (" & ROBOCOPYVersion.FileMajorPart.ToString & "." & ROBOCOPYVersion.FileMinorPart.ToString & "." & ROBOCOPYVersion.FileBuildPart.ToString & "." & ROBOCOPYVersion.FilePrivatePart.ToString & ") wird von RoboGUI unterstützt, ist aber schon ein wenig älter." & Module_ROBOCOPY.NewLine(1) & _
                                 "Die nicht unterstützten Optionen werden ausgeblendet." & NewLine(2) & "Um alle Optionen verfügbar zu haben, wird mindestens ROBOCOPY 5.1.10.1027 benötigt.", MsgBoxStyle.Exclamation, "ältere ROBOCOPY-Version")
                         Case "4.0.1.96"
-                            MsgBox("Die gefundene ROBOCOPY-Version (" & [ROBOCOPYVersion].FileMajorPart.ToString & "." & [ROBOCOPYVersion].FileMinorPart.ToString & "." & [ROBOCOPYVersion].FileBuildPart.ToString & "." & [ROBOCOPYVersion].FilePrivatePart.ToString & ") wird von RoboGUI unterstützt, ist aber schon sehr alt." & Module_ROBOCOPY.NewLine(1) & _
+                            MsgBox("Die gefundene ROBOCOPY-Version (" & ROBOCOPYVersion.FileMajorPart.ToString & "." & ROBOCOPYVersion.FileMinorPart.ToString & "." & ROBOCOPYVersion.FileBuildPart.ToString & "." & ROBOCOPYVersion.FilePrivatePart.ToString & ") wird von RoboGUI unterstützt, ist aber schon sehr alt." & Module_ROBOCOPY.NewLine(1) & _
                                 "Die nicht unterstützten Optionen werden ausgeblendet." & Module_ROBOCOPY.NewLine(1) & "Das Speichern von Jobs und Jobvorlagen ist mit dieser Version nicht möglich !" & Module_ROBOCOPY.NewLine(2) & _
                                 "Um alle Optionen verfügbar zu haben, wird mindestens ROBOCOPY 5.1.10.1027 benötigt.", MsgBoxStyle.Exclamation, "ältere ROBOCOPY-Version")
                         Case Else
-                            MsgBox("Die gefundene ROBOCOPY-Version (" & [ROBOCOPYVersion].FileMajorPart.ToString & "." & [ROBOCOPYVersion].FileMinorPart.ToString & "." & [ROBOCOPYVersion].FileBuildPart.ToString & "." & [ROBOCOPYVersion].FilePrivatePart.ToString & ") wird von RoboGUI (noch) nicht unterstützt." & Module_ROBOCOPY.NewLine(1) & _
+                            MsgBox("Die gefundene ROBOCOPY-Version (" & ROBOCOPYVersion.FileMajorPart.ToString & "." & ROBOCOPYVersion.FileMinorPart.ToString & "." & ROBOCOPYVersion.FileBuildPart.ToString & "." & ROBOCOPYVersion.FilePrivatePart.ToString & ") wird von RoboGUI (noch) nicht unterstützt." & Module_ROBOCOPY.NewLine(1) & _
                                 "Sie können jedoch auf eigene Gefahr weiterarbeiten." & Module_ROBOCOPY.NewLine(1) & "Einige Optionen werden dann jedoch mglw. nicht korrekt interpretiert." & Module_ROBOCOPY.NewLine(2) & _
                                 "Bitte eine Mail mit der Versionsnummer an support@robogui.example senden !", MsgBoxStyle.Exclamation, "ROBOCOPY-Version nicht unterstützt")
                     End Select

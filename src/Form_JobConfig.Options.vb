@@ -191,16 +191,14 @@ Partial Public Class Form_JobConfig
     '''Maske ungültig
     '''</summary>
     Private Sub TextBoxes_FileMasks_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TextBox_DoNotCopy.Validating, TextBox_FileMask.Validating, TextBox_SubDirsNotCopy.Validating
-        Dim StringChar As Char = String.Empty
-
         ' Clear the error first, so empty or wildcard-only text ends up valid.
         ErrorProvider_FormJobConfig.SetError(CType(sender, Control), String.Empty)
 
         ' Each character goes to IsValidPath on its own, and * and ? are skipped. The first
         ' character that fails sets the error and stops the loop. sender.Text is late-bound.
-        For Each StringChar In sender.Text
+        For Each StringChar As Char In sender.Text
             If StringChar.ToString <> "*" And StringChar.ToString <> "?" Then
-                If IsValidPath(CType(StringChar, String)) = True Then
+                If IsValidPath(StringChar) = True Then
                     ErrorProvider_FormJobConfig.SetError(CType(sender, Control), String.Empty)
                 Else
                     ErrorProvider_FormJobConfig.SetError(CType(sender, Control), "Ungültige Maske !")
@@ -371,7 +369,6 @@ Partial Public Class Form_JobConfig
     '''ROBOCOPY ausführen...
     '''</summary>
     Private Sub Button_CMDRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_CMDRun.Click
-        Dim ProcessID As Integer = 0
         ' /K keeps the console open after the command ends, so its output stays readable. The
         ' command box text is passed unchanged, including any manual edits.
         Dim CMDString As String = "CMD.EXE /K " & TextBox_CMD.Text
@@ -379,7 +376,7 @@ Partial Public Class Form_JobConfig
         Try
             ' The call does not wait for the console. Failures, such as a missing command
             ' interpreter, are reported in a message box instead of being thrown.
-            ProcessID = Shell(CMDString, AppWinStyle.NormalFocus, False, -1)
+            Shell(CMDString, AppWinStyle.NormalFocus, False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Fehler beim Aufrufen des Konsolenfensters")
         End Try

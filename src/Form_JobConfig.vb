@@ -14,8 +14,8 @@ Partial Public Class Form_JobConfig
     Friend WithEvents SaveFileDialog_FormJobConfig As System.Windows.Forms.SaveFileDialog
 
     ''' <summary>
-    ''' Declared without an initializer, so it holds Nothing until other code assigns it; anything
-    ''' that reads its members before then has to allow for Nothing.
+    ''' Declared without an initializer, so its string members hold Nothing until other code assigns
+    ''' it; anything that reads them before then has to allow for Nothing.
     ''' </summary>
     Friend TempRCO As ROBOCOPY_Options
 

@@ -6,7 +6,7 @@ Partial Public Class Form_TemplateConfig
     '''
     ''' Speichert das gewählte Template
     '''     
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
+    Private Sub Button_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
         ' Close raises FormClosing, whose checks can cancel it and keep the dialog open. Only a
         ' dialog that closes (hidden, or given a result) offers to save, with the checked values.
         Close()
@@ -18,11 +18,9 @@ Partial Public Class Form_TemplateConfig
     '''   
     Private Sub Form_TemplateConfig_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim fileMaskChar As Char = String.Empty
-
         ' Each character is checked on its own; the wildcards * and ? are skipped, so only the
         ' other characters reach IsValidPath.
-        For Each fileMaskChar In TextBox_FileMask.Text
+        For Each fileMaskChar As Char In TextBox_FileMask.Text
             If Not fileMaskChar.ToString = "*" And Not fileMaskChar.ToString = "?" Then
                 If Not IsValidPath(fileMaskChar) Then
                     Beep()
@@ -48,9 +46,8 @@ Partial Public Class Form_TemplateConfig
             TextBox_FileMask.Text = TextBox_FileMask.Text.Trim
         End If
 
-        fileMaskChar = String.Empty
 
-        For Each fileMaskChar In TextBox_DoNotCopy.Text
+        For Each fileMaskChar As Char In TextBox_DoNotCopy.Text
             If Not fileMaskChar.ToString = "*" And Not fileMaskChar.ToString = "?" Then
                 If Not IsValidPath(fileMaskChar) Then
 
@@ -76,9 +73,8 @@ Partial Public Class Form_TemplateConfig
         '''
         ''' Überprüfung der Eingaben der nicht zu kopierenden Verzeichnisstrukturen
         ''' 
-        fileMaskChar = String.Empty
 
-        For Each fileMaskChar In TextBox_SubDirsNotCopy.Text
+        For Each fileMaskChar As Char In TextBox_SubDirsNotCopy.Text
             If Not fileMaskChar.ToString = "*" And Not fileMaskChar.ToString = "?" Then
                 If Not IsValidPath(fileMaskChar) Then
 

@@ -3,8 +3,8 @@ Partial Public Class Form_TemplateConfig
 
     ''' <summary>
     ''' Loads a template's options into the controls. SetValuesIsActive stays True for the whole
-    ''' load so that TemplateChanged ignores the change events it raises. Because TempRCO is
-    ''' replaced here, a later Get_Values writes back into whatever RO was passed in.
+    ''' load so that TemplateChanged ignores the change events it raises. TempRCO takes a copy of RO
+    ''' here, so a later Get_Values fills that copy and leaves the caller's RO as it was.
     ''' </summary>
     Friend Sub Set_Values(ByVal RO As ROBOCOPY_Options)
         SetValuesIsActive = True
@@ -49,7 +49,7 @@ Partial Public Class Form_TemplateConfig
             ' The control shows 64 divided by the inter-packet gap. For example, RO_IPG = 32 shows
             ' 2. Get_Values applies CInt(64 / value), which turns 2 back into 32. A gap of 0 means
             ' no throttling, so the value is never divided by zero.
-            NumericUpDown_BandWith.Value = CDec((64.0 / TempRCO.RO_IPG).ToString)
+            NumericUpDown_BandWith.Value = CDec(64.0 / TempRCO.RO_IPG)
         Else
             CheckBox_ReduceBandwith.Checked = False
             NumericUpDown_BandWith.Value = 1
@@ -93,9 +93,9 @@ Partial Public Class Form_TemplateConfig
             ' The text before the first space fills the number control, and the rest selects the
             ' unit.
             If TempRCO.MinUnit = "Bytes" And TempRCO.RO_MIN > 1024 Then
-                Dim k As String = Calc_ComputerValue(TempRCO.RO_MIN)
-                NumericUpDown_MinSize.Value = CDec(k.Substring(0, k.IndexOf(" ")))
-                ComboBox_MinSize.SelectedIndex = ComboBox_MinSize.FindString(k.Substring(k.IndexOf(" ") + 1))
+                Dim SizeText As String = Calc_ComputerValue(TempRCO.RO_MIN)
+                NumericUpDown_MinSize.Value = CDec(SizeText.Substring(0, SizeText.IndexOf(" ")))
+                ComboBox_MinSize.SelectedIndex = ComboBox_MinSize.FindString(SizeText.Substring(SizeText.IndexOf(" ") + 1))
             Else
                 NumericUpDown_MinSize.Value = TempRCO.RO_MIN
                 ComboBox_MinSize.SelectedIndex = ComboBox_MinSize.FindString(TempRCO.MinUnit)
@@ -107,9 +107,9 @@ Partial Public Class Form_TemplateConfig
         If TempRCO.RO_MAX <> 0 Then
             CheckBox_MaxSize.Checked = True
             If TempRCO.MaxUnit = "Bytes" And TempRCO.RO_MAX > 1024 Then
-                Dim k As String = Calc_ComputerValue(TempRCO.RO_MAX)
-                NumericUpDown_MaxSize.Value = CDec(k.Substring(0, k.IndexOf(" ")))
-                ComboBox_MaxSize.SelectedIndex = ComboBox_MaxSize.FindString(k.Substring(k.IndexOf(" ") + 1))
+                Dim SizeText As String = Calc_ComputerValue(TempRCO.RO_MAX)
+                NumericUpDown_MaxSize.Value = CDec(SizeText.Substring(0, SizeText.IndexOf(" ")))
+                ComboBox_MaxSize.SelectedIndex = ComboBox_MaxSize.FindString(SizeText.Substring(SizeText.IndexOf(" ") + 1))
             Else
                 NumericUpDown_MaxSize.Value = TempRCO.RO_MAX
                 ComboBox_MaxSize.SelectedIndex = ComboBox_MaxSize.FindString(TempRCO.MaxUnit)
@@ -224,7 +224,7 @@ Partial Public Class Form_TemplateConfig
         TempRCO.RO_TBD = CheckBox_WaitForShares.Checked
         TempRCO.RO_ZB = CheckBox_RestartMode.Checked
         If CheckBox_ReduceBandwith.Checked Then
-            TempRCO.RO_IPG = CInt(64.0 / Val(NumericUpDown_BandWith.Value))
+            TempRCO.RO_IPG = CInt(64.0 / CDbl(NumericUpDown_BandWith.Value))
         Else
             TempRCO.RO_IPG = 0
         End If
@@ -318,14 +318,14 @@ Partial Public Class Form_TemplateConfig
         End If
         ' Letters are appended in a fixed order (D, A, T, S, O, U). If no box is checked, RO_COPY
         ' is empty.
-        Dim tmps As String = String.Empty
-        If CheckBox_CopyContent.Checked = True Then tmps = tmps & "D"
-        If CheckBox_CopyAttribs.Checked = True Then tmps = tmps & "A"
-        If CheckBox_CopyFileTimestamp.Checked = True Then tmps = tmps & "T"
-        If CheckBox_CopyACL.Checked = True Then tmps = tmps & "S"
-        If CheckBox_CopyOwner.Checked = True Then tmps = tmps & "O"
-        If CheckBox_CopyAccounting.Checked = True Then tmps = tmps & "U"
-        TempRCO.RO_COPY = tmps
+        Dim TempCopies As String = String.Empty
+        If CheckBox_CopyContent.Checked = True Then TempCopies = TempCopies & "D"
+        If CheckBox_CopyAttribs.Checked = True Then TempCopies = TempCopies & "A"
+        If CheckBox_CopyFileTimestamp.Checked = True Then TempCopies = TempCopies & "T"
+        If CheckBox_CopyACL.Checked = True Then TempCopies = TempCopies & "S"
+        If CheckBox_CopyOwner.Checked = True Then TempCopies = TempCopies & "O"
+        If CheckBox_CopyAccounting.Checked = True Then TempCopies = TempCopies & "U"
+        TempRCO.RO_COPY = TempCopies
         TempRCO.RO_DCOPY_T = CheckBox_CopyDirTimeStamp.Checked
         TempRCO.RO_FAT = CheckBox_DOSFileNames.Checked
         Include = String.Empty
@@ -456,23 +456,23 @@ Partial Public Class Form_TemplateConfig
 #End Region
 
 #Region "Vorlage löschen"
-    Private Sub SaveChangedTemplate(ByVal LV As ListViewItem)
-        If LV IsNot Nothing Then
+    Private Sub SaveChangedTemplate(ByVal LVI As ListViewItem)
+        If LVI IsNot Nothing Then
             ' A Tag that was never set converts to False, so such entries never prompt.
-            If CBool(LV.Tag) = True Then
-                If MsgBox("Die Jobvorlage " & LV.Text & " wurde geändert und noch nicht gespeichert." & NewLine(2) & "Sollen die Änderungen jetzt gespeichert werden ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Änderungen speichern ?") = MsgBoxResult.Yes Then
-                    Dim JT As JobTemplate = JobTemplates.GetTemplate(LV.Text)
+            If CBool(LVI.Tag) = True Then
+                If MsgBox("Die Jobvorlage " & LVI.Text & " wurde geändert und noch nicht gespeichert." & NewLine(2) & "Sollen die Änderungen jetzt gespeichert werden ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Änderungen speichern ?") = MsgBoxResult.Yes Then
+                    Dim JT As JobTemplate = JobTemplates.GetTemplate(LVI.Text)
                     ' Get_Values fills TempRCO from the controls before it is handed to the
                     ' template.
                     Get_Values()
                     JT.RCO = TempRCO
                     JT.Save("")
-                    LV.SubItems(1).Text = JT.Get_CommandString(False)
+                    LVI.SubItems(1).Text = JT.Get_CommandString(False)
                 End If
                 ' The changed mark is cleared whether or not the user chose to save, so answering
                 ' No drops the prompt for these edits.
-                LV.Tag = False
-                LV.Font = New Font(LV.Font, FontStyle.Regular)
+                LVI.Tag = False
+                LVI.Font = New Font(LVI.Font, FontStyle.Regular)
                 Button_Save.Enabled = False
             End If
         End If

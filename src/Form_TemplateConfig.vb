@@ -58,8 +58,8 @@ Partial Public Class Form_TemplateConfig
     Friend WithEvents OpenFileDialog_FormTempConfig As System.Windows.Forms.OpenFileDialog
 
     ''' <summary>
-    ''' Friend lets other code in the assembly read or replace the options this form works on. It is
-    ''' Nothing until something assigns it, so readers must allow for that.
+    ''' Friend lets other code in the assembly read or replace the options this form works on. Its
+    ''' string members are Nothing until something assigns it, so readers must allow for that.
     ''' </summary>
     Friend TempRCO As ROBOCOPY_Options
     ''' <summary>
