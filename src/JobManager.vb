@@ -63,9 +63,7 @@ Friend Class JobManager
 
     Friend Sub CancelJob(ByVal Name As String)
         If JobExists(Name) = True Then
-            Dim J As CopyJob
-            J = GetJob(Name)
-            J.Cancel()
+            GetJob(Name).Cancel()
         Else
             Throw New Exception("Es existiert kein Kopierjob mit dem Namen """ & Name & """ !")
         End If
@@ -73,9 +71,7 @@ Friend Class JobManager
 
     Friend Sub ScheduleJob(ByVal Name As String)
         If JobExists(Name) = True Then
-            Dim J As CopyJob
-            J = GetJob(Name)
-            J.Schedule()
+            GetJob(Name).Schedule()
         Else
             Throw New Exception("Es existiert kein Kopierjob mit dem Namen """ & Name & """ !")
         End If
@@ -86,12 +82,10 @@ Friend Class JobManager
     ''' </summary>
     Friend Sub CopyJobsToClipboard(ByVal Names As List(Of String))
         Dim LVIL As New List(Of ListViewItem)
-        Dim LVI As ListViewItem
         For Each N As String In Names
             Dim J As CopyJob = GetJob(N)
             If JobExists(N) Then
-                LVI = J.CompleteJobListViewItem
-                LVIL.Add(LVI)
+                LVIL.Add(J.CompleteJobListViewItem)
             Else
                 Throw New Exception("Es existiert kein Kopierjob mit dem Namen """ & N & """ !")
             End If
@@ -148,13 +142,12 @@ Friend Class JobManager
     ''' </summary>
     Friend ReadOnly Property NewJobName As String
         Get
-            Dim N As Integer = CountJobs
-            Dim NJN As String = "Kopierjob "
+            Dim Prefix As String = "Kopierjob "
             Dim I As Integer = 1
-            Do While JobExists(NJN & I.ToString) = True
+            Do While JobExists(Prefix & I.ToString) = True
                 I += 1
             Loop
-            Return NJN & I.ToString
+            Return Prefix & I.ToString
         End Get
     End Property
 

@@ -15,7 +15,7 @@ Friend Class JobTemplate
 #Region "Private Attributes"
 
     Private N As String = String.Empty
-    Private IC As Boolean = True
+    Private IsChanged As Boolean = True
 
 #End Region
 
@@ -43,17 +43,17 @@ Friend Class JobTemplate
 #Region "Functions"
 
     ''' <summary>
-    ''' AName is built before N is cleared. After that, Name no longer gives the file name.
+    ''' TemplatePath is built before N is cleared. After that, Name no longer gives the file name.
     ''' </summary>
     Friend Sub Delete()
         Form_Main.ComboBox_JobTemplate.Items.RemoveAt(Form_Main.ComboBox_JobTemplate.FindStringExact(Name))
-        Dim AName As String = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.SpecialDirectories.MyDocuments & IO.Path.DirectorySeparatorChar & Application.ProductName, Name)
+        Dim TemplatePath As String = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.SpecialDirectories.MyDocuments & IO.Path.DirectorySeparatorChar & Application.ProductName, Name)
         N = Nothing
         RCO = Nothing
-        IC = False
+        IsChanged = False
         Try
-            If My.Computer.FileSystem.FileExists(AName & ".RCT") Then
-                My.Computer.FileSystem.DeleteFile(AName & ".RCT")
+            If My.Computer.FileSystem.FileExists(TemplatePath & ".RCT") Then
+                My.Computer.FileSystem.DeleteFile(TemplatePath & ".RCT")
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Fehler beim Löschen der Jobvorlagendatei")
@@ -72,9 +72,9 @@ Friend Class JobTemplate
     Friend Property Name As String
         Set(ByVal value As String)
             Try
-                Dim AName As String = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.SpecialDirectories.MyDocuments & IO.Path.DirectorySeparatorChar & Application.ProductName, Name)
-                If My.Computer.FileSystem.FileExists(AName & ".RCT") Then
-                    My.Computer.FileSystem.RenameFile(AName & ".RCT", value & ".RCT")
+                Dim TemplatePath As String = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.SpecialDirectories.MyDocuments & IO.Path.DirectorySeparatorChar & Application.ProductName, Name)
+                If My.Computer.FileSystem.FileExists(TemplatePath & ".RCT") Then
+                    My.Computer.FileSystem.RenameFile(TemplatePath & ".RCT", value & ".RCT")
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Fehler beim Umbenennen der Vorlagendatei")
@@ -100,16 +100,15 @@ Friend Class JobTemplate
         End If
 
         Try
-            Dim FN As String
-            Dim S As Integer = 0
+            Dim CommandLine As String
 
             ' /SAVE makes the tool write its options to "<Filename>.RCJ". /QUIT makes it stop
             ' without copying anything, and /NOSD and /NODD leave source and destination out of
             ' the file. Quotes around the path are trimmed and then put back once.
-            FN = Me.Get_CommandString & " /NOSD /NODD /QUIT /SAVE:""" & Filename.Trim(""""c) & """"
+            CommandLine = Me.Get_CommandString & " /NOSD /NODD /QUIT /SAVE:""" & Filename.Trim(""""c) & """"
             ' Shell waits up to 30000 ms for the tool to exit. Success is judged only by whether
             ' the .RCJ file exists.
-            S = Shell(FN, AppWinStyle.Hide, True, 30000)
+            Shell(CommandLine, AppWinStyle.Hide, True, 30000)
             If My.Computer.FileSystem.FileExists(Filename & ".RCJ") Then
                 AppendInfo(Filename & ".RCJ", Me.RCO)
 
